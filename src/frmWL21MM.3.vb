@@ -1,0 +1,68 @@
+#Region "01:使用する名前空間の定義"
+Option Strict Off
+Option Explicit On
+Imports VB = Microsoft.VisualBasic
+#End Region
+
+Partial Friend Class frmWL21MM
+	Inherits System.Windows.Forms.Form
+
+#Region "18:文字数制限用変数"
+#End Region
+
+	'初期化ファイルから文字数制限を読み込む
+	Private Sub ReadMojiLimit()
+		Dim f As New Cls_Ini
+		Dim bBuf As Boolean
+		
+		f.Path = GetCfgFileName()
+		f.Read()
+		f.Section = "文字数制限"
+		
+		' The flag is cleared while the list is replaced and then restored to its earlier value,
+		' so the caller's setting is kept.
+		bBuf = IsUpdateControls
+		IsUpdateControls = False
+		M_slstLimitHelp = New CStringList
+		IsUpdateControls = bBuf
+	End Sub
+	
+	Private Sub SetTitleBar()
+		Dim sTmp As String
+		sTmp = "非常通報装置 WhiteLock21MMの設定"
+		' In VB an empty name also equals vbNullString, so it gets the plain title.
+		If G_strEditFileName <> vbNullString Then
+			sTmp = G_strEditFileName & " - " & sTmp
+		Else
+			sTmp = sTmp
+		End If
+		Me.Text = sTmp
+	End Sub
+	
+	Private Sub ReadSettings()
+		Dim ini As New Cls_Ini
+		ini.Path = mdlWL100FileIO.GetCfgFileName()
+		ini.Read()
+		' Only device type 5 reads section A; every other type reads section D.
+		ini.Section = IIf(G_intEditWlType = 5, "手順文字列Ａ", "手順文字列Ｄ")
+		' A missing key leaves the command as an empty string.
+		M_sFreeTelCommand = ini.GetString("タダ電通報", "")
+		M_sToneModemCommand = ini.GetString("トーンモデム", "")
+	End Sub
+	
+	Private Sub FrmWL21MM_Activated(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Me.Activated
+	End Sub
+	
+	Private Sub FrmWL21MM_KeyDown(ByVal eventSender As Object, ByVal eventArgs As KeyEventArgs) Handles Me.KeyDown
+		Dim KeyCode As Short = eventArgs.KeyCode
+		' KeyData keeps the modifier flags above bit 16, so integer division by &H10000 leaves
+		' them alone: Ctrl+Shift+D gives (&H20000 + &H10000 + &H44) \ &H10000 = 3.
+		Dim Shift As Short = eventArgs.KeyData \ &H10000
+		If KeyCode = System.Windows.Forms.Keys.D Then
+			' Both Ctrl and Shift must be held; Ctrl+D or Shift+D alone does nothing.
+			If eventArgs.Control And eventArgs.Shift Then
+				FrmDontShow.Show()
+			End If
+		End If
+	End Sub
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmWL21MM
+    Inherits System.Windows.Forms.Form
+
+End Class
