@@ -50,6 +50,59 @@ Partial Friend Class frmWL21MM
 		M_sToneModemCommand = ini.GetString("トーンモデム", "")
 	End Sub
 	
+	'保守センタ一覧（位置 0 は未選択）
+	Private Sub ReadMailCenterList()
+		G_slstCenterList = New CStringList
+		G_slstCenterNotes = New CStringList
+		G_slstCenterList.Add("")
+		G_slstCenterNotes.Add("")
+		Call ReadCfgList(IIf(G_intEditWlType = 5, GSTR_CENTER_INFO_A_SECTION, GSTR_CENTER_INFO_D_SECTION), G_slstCenterList, GSTR_CENTER_NOTES_SECTION, G_slstCenterNotes)
+	End Sub
+
+	'留守番一覧（位置 0 は未選択）
+	Private Sub ReadAnswerList()
+		G_slstAnswerList = New CStringList
+		G_slstAnswerNotes = New CStringList
+		G_slstAnswerList.Add("")
+		G_slstAnswerNotes.Add("")
+		Call ReadCfgList(IIf(G_intEditWlType = 5, GSTR_ANSWER_INFO_A_SECTION, GSTR_ANSWER_INFO_D_SECTION), G_slstAnswerList, IIf(G_intEditWlType = 5, GSTR_ANSWER_NOTES_A_SECTION, GSTR_ANSWER_NOTES_D_SECTION), G_slstAnswerNotes)
+	End Sub
+
+	'プロバイダ（センター説明）とそのセンタ番号の一覧
+	Private Sub ReadProviderList()
+		M_slstProvider = New CStringList
+		M_slstProvCenter = New CStringList
+		Call ReadCfgList(IIf(G_intEditWlType = 5, GSTR_CENTER_INFO_A_SECTION, GSTR_CENTER_INFO_D_SECTION), M_slstProvCenter, GSTR_CENTER_NOTES_SECTION, M_slstProvider)
+	End Sub
+
+	'登録できない電話番号の一覧
+	Private Sub ReadIngoreList()
+		G_slstIgnoreList = New CStringList
+		Call ReadCfgList(GSTR_IGNORE_NUMBER_SECTION, G_slstIgnoreList, "", Nothing)
+	End Sub
+
+	'初期化ファイルのセクションのキー 1, 2, … を空になるまで一覧に加える（説明は同じキーで別セクション）
+	Private Sub ReadCfgList(ByVal strSection As String, ByVal slstList As CStringList, ByVal strNotesSection As String, ByVal slstNotes As CStringList)
+		Dim ini As New Cls_Ini
+		Dim intI As Integer
+		Dim strValue As String
+
+		ini.Path = GetCfgFileName()
+		ini.Read()
+		intI = 1
+		Do
+			ini.Section = strSection
+			strValue = ini.GetString(CStr(intI), "")
+			If strValue = "" Then Exit Do
+			slstList.Add(strValue)
+			If Not slstNotes Is Nothing Then
+				ini.Section = strNotesSection
+				slstNotes.Add(ini.GetString(CStr(intI), ""))
+			End If
+			intI = intI + 1
+		Loop
+	End Sub
+	
 	Private Sub FrmWL21MM_Activated(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Me.Activated
 	End Sub
 	

@@ -171,14 +171,14 @@ Partial Friend Class frmWL21MM
         If GetIgnoreErrors() Then
             ' The form is hidden while the send dialog is shown modally.
             Me.Visible = False
-            FrmSendData21w.M_IsReadMode = False
-            FrmSendData21w.ShowDialog()
+            FrmSendData21.M_IsReadMode = False
+            FrmSendData21.ShowDialog()
         Else
             'V1.50改造 ↓
             If ChkSetting() = 0 Then
                 Me.Visible = False
-                FrmSendData21w.M_IsReadMode = False
-                FrmSendData21w.ShowDialog()
+                FrmSendData21.M_IsReadMode = False
+                FrmSendData21.ShowDialog()
             End If
         End If
     End Sub

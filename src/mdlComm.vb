@@ -1054,4 +1054,91 @@ Friend Module mdlComm
 			tmpEEPWD(172 + i) = tmpB3(i)
 		Next i
 	End Sub
+
+	'-------------------------------------------------------------------------
+	' 本体とのやりとり（手順は FrmSendData21 の先頭を参照）
+	'-------------------------------------------------------------------------
+	Private Const BLOCK_SIZE As Integer = 25 'データフレーム１つのバイト数
+
+	'フレームを送る：コマンド文字、データを２桁の16進で、TERMINATE_CODE
+	Public Sub SendFrame(ByVal objPort As System.IO.Ports.SerialPort, ByVal strCmd As String, ByVal bytData() As Byte)
+		Dim i As Integer
+		wBuf(0) = Asc(strCmd)
+		wCnt = 1
+		For i = 0 To UBound(bytData)
+			ToAscii2(bytData(i), wBuf(wCnt), wBuf(wCnt + 1))
+			wCnt = wCnt + 2
+		Next i
+		wBuf(wCnt) = TERMINATE_CODE
+		wCnt = wCnt + 1
+		objPort.Write(wBuf, 0, wCnt)
+	End Sub
+
+	'フレームを受け取る：コマンド文字を返し、データを rBuf、その数を rCnt に置く
+	Public Function RecvFrame(ByVal objPort As System.IO.Ports.SerialPort) As String
+		Dim strLine As String
+		Dim i As Integer
+		strLine = objPort.ReadTo(Chr(TERMINATE_CODE))
+		rCnt = 0
+		For i = 2 To Len(strLine) - 1 Step 2
+			If Not ToHex2(Asc(Mid(strLine, i, 1)), Asc(Mid(strLine, i + 1, 1)), rBuf(rCnt)) Then Return ""
+			rCnt = rCnt + 1
+		Next i
+		RecvFrame = Left(strLine, 1)
+	End Function
+
+	'コマンドを送り、データを BLOCK_SIZE ずつ D フレームで送る。すべてに K が返れば True
+	Public Function WriteBlock(ByVal objPort As System.IO.Ports.SerialPort, ByVal strCmd As String, ByVal bytHead As Byte, ByVal bytData() As Byte) As Boolean
+		Dim intPos As Integer
+		Dim bytBlock() As Byte
+		SendFrame(objPort, strCmd, New Byte() {bytHead})
+		If RecvFrame(objPort) <> "K" Then Return False
+		For intPos = 0 To UBound(bytData) Step BLOCK_SIZE
+			ReDim bytBlock(Math.Min(BLOCK_SIZE, bytData.Length - intPos) - 1)
+			System.Array.Copy(bytData, intPos, bytBlock, 0, bytBlock.Length)
+			SendFrame(objPort, "D", bytBlock)
+			If RecvFrame(objPort) <> "K" Then Return False
+		Next intPos
+		Return True
+	End Function
+
+	'コマンドを送り、D フレームでデータを受け取る。intLen バイト（0 なら RX_EOF_CD の前まで）を返し、失敗は Nothing
+	Public Function ReadBlock(ByVal objPort As System.IO.Ports.SerialPort, ByVal strCmd As String, ByVal bytHead() As Byte, ByVal intLen As Integer) As Byte()
+		Dim lstData As New System.Collections.Generic.List(Of Byte)
+		Dim i As Integer
+		SendFrame(objPort, strCmd, bytHead)
+		If RecvFrame(objPort) <> "K" Then Return Nothing
+		Do
+			SendFrame(objPort, "D", New Byte() {})
+			If RecvFrame(objPort) <> "D" Or rCnt = 0 Then Return Nothing
+			For i = 0 To rCnt - 1
+				If intLen = 0 And rBuf(i) = RX_EOF_CD Then Return lstData.ToArray()
+				lstData.Add(rBuf(i))
+				If lstData.Count = intLen Then Return lstData.ToArray()
+			Next i
+		Loop
+	End Function
+
+	'本体のバージョン等を読む（wl21Ver, um01Ver, um01Ser, simTel）。WL21MM の本体なら True
+	Public Function ReadVersion(ByVal objPort As System.IO.Ports.SerialPort) As Boolean
+		Dim bytData() As Byte
+		Dim strVer() As String
+		bytData = ReadBlock(objPort, "V", New Byte() {}, 0)
+		If bytData Is Nothing Then Return False
+		strVer = Split(Encoding.ASCII.GetString(bytData), ",")
+		If UBound(strVer) <> 3 Then Return False
+		wl21Ver = strVer(0)
+		um01Ver = strVer(1)
+		um01Ser = strVer(2)
+		simTel = strVer(3)
+		ReadVersion = CheckVersionNumber(SetTipVersion(wl21Ver))
+	End Function
+
+	'ポートを開く
+	Public Function OpenCommPort(ByVal strName As String, ByVal intTimeout As Integer) As System.IO.Ports.SerialPort
+		OpenCommPort = New System.IO.Ports.SerialPort(strName, 9600, System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
+		OpenCommPort.ReadTimeout = intTimeout
+		OpenCommPort.WriteTimeout = intTimeout
+		OpenCommPort.Open()
+	End Function
 End Module

@@ -1261,24 +1261,24 @@ proc_err:
         ' 停電検出時間(分単位)
         udtWL21MM.lngPowerCutTime = 200
         ' 所在地情報
-        udtWL21MMNowCfg.strSyozaiti = "ホワイトロック２１ＭＭ"
+        udtWL21MM.strSyozaiti = "ホワイトロック２１ＭＭ"
         ' 警報発生ヘッダ
-        udtWL21MMNowCfg.strKeihouOnHd = "★警報発生"
+        udtWL21MM.strKeihouOnHd = "★警報発生"
         ' 警報解除ヘッダ 
-        udtWL21MMNowCfg.strKeihouOffHd = "☆警報解除"
+        udtWL21MM.strKeihouOffHd = "☆警報解除"
         ' 接点入力メッセージ
-        udtWL21MMNowCfg.strSettenInputMsg(1) = "入力１"
-        udtWL21MMNowCfg.strSettenInputMsg(2) = "入力２"
-        udtWL21MMNowCfg.strSettenInputMsg(3) = "入力３"
-        udtWL21MMNowCfg.strSettenInputMsg(4) = "入力４"
-        udtWL21MMNowCfg.strSettenInputMsg(5) = "入力５"
-        udtWL21MMNowCfg.strSettenInputMsg(6) = "入力６"
-        udtWL21MMNowCfg.strSettenInputMsg(7) = "入力７"
-        udtWL21MMNowCfg.strSettenInputMsg(8) = "入力８"
+        udtWL21MM.strSettenInputMsg(1) = "入力１"
+        udtWL21MM.strSettenInputMsg(2) = "入力２"
+        udtWL21MM.strSettenInputMsg(3) = "入力３"
+        udtWL21MM.strSettenInputMsg(4) = "入力４"
+        udtWL21MM.strSettenInputMsg(5) = "入力５"
+        udtWL21MM.strSettenInputMsg(6) = "入力６"
+        udtWL21MM.strSettenInputMsg(7) = "入力７"
+        udtWL21MM.strSettenInputMsg(8) = "入力８"
         ' Index 9 is the power-failure message and index 10 the periodic-report message, the
         ' positions ChkSMSMess checks.
-        udtWL21MMNowCfg.strSettenInputMsg(9) = "停電"
-        udtWL21MMNowCfg.strSettenInputMsg(10) = GSTR_REGULARMAIL
+        udtWL21MM.strSettenInputMsg(9) = "停電"
+        udtWL21MM.strSettenInputMsg(10) = GSTR_REGULARMAIL
         ' 指定日
         udtWL21MM.intSiteibi = 0
         ' 指定時刻     
@@ -2133,5 +2133,66 @@ proc_err:
                     End If
                 Next
     End Function
+
+    '===============================================
+    ' 入力チェック・エラーログ
+    '===============================================
+    Public G_blnEndOfApp As Boolean
+    Public G_strLogMsg As String = ""
+
+    ' １文字の数字か
+    Public Function IsDigit(ByVal S As String) As Boolean
+        IsDigit = Len(S) = 1 And S >= "0" And S <= "9"
+    End Function
+
+    ''' <summary>
+    ''' 本体のメッセージ（Shift_JIS）に変換できる文字だけか。半角英数記号・半角カナ・全角の
+    ''' それぞれを許すかを指定する。
+    ''' </summary>
+    Public Function CanConvMessageCode(ByVal strMsg As String, ByVal blnHankaku As Boolean, ByVal blnHankakuKana As Boolean, ByVal blnZenkaku As Boolean) As Boolean
+        Dim encSJIS As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)
+        Dim C As String
+        Dim bytC() As Byte
+
+        CanConvMessageCode = True
+        For intLoopCnt As Integer = 1 To Len(strMsg)
+            C = Mid(strMsg, intLoopCnt, 1)
+            bytC = encSJIS.GetBytes(C)
+            If encSJIS.GetString(bytC) <> C Then Return False
+            If bytC.Length = 2 Then
+                If Not blnZenkaku Then Return False
+            ElseIf bytC(0) >= &HA1 And bytC(0) <= &HDF Then
+                If Not blnHankakuKana Then Return False
+            ElseIf Not blnHankaku Then
+                Return False
+            End If
+        Next
+    End Function
+
+    ' 番号の入力欄：空か電話番号なら OK、誤りは背景色で示す
+    Public Function FTextBoxNumberCheck(ByVal txtBox As System.Windows.Forms.TextBox) As Boolean
+        FTextBoxNumberCheck = txtBox.Text = "" OrElse IsTelNumber(txtBox.Text)
+        Call ShowCheckResult(txtBox, FTextBoxNumberCheck)
+    End Function
+
+    ' メッセージの入力欄：全角文字だけなら OK、誤りは背景色で示す
+    Public Function FTextBoxNumberCheckZ(ByVal txtBox As System.Windows.Forms.TextBox) As Boolean
+        FTextBoxNumberCheckZ = CanConvMessageCode(txtBox.Text, False, False, True)
+        Call ShowCheckResult(txtBox, FTextBoxNumberCheckZ)
+    End Function
+
+    Private Sub ShowCheckResult(ByVal txtBox As System.Windows.Forms.TextBox, ByVal blnOK As Boolean)
+        If blnOK Then
+            txtBox.BackColor = System.Drawing.SystemColors.Window
+        Else
+            txtBox.BackColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 192, 192))
+        End If
+    End Sub
+
+    ' エラーをログに追加する（Ctrl+Shift+D のログ画面で見る）
+    Public Sub ErrMsg(ByVal lngErrNo As Integer, ByVal strErrDesc As String, ByVal strModule As String, ByVal lngLine As Integer)
+        G_strLogMsg = G_strLogMsg & Format(Now, "yyyy/MM/dd HH:mm:ss") & " " & strModule & " 行" & lngLine & _
+            " エラー" & lngErrNo & "：" & strErrDesc & vbCrLf
+    End Sub
 
 End Module
