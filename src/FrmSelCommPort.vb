@@ -39,9 +39,12 @@ Friend Class FrmSelCommPort
 		Me.Text = "通信ﾎﾟｰﾄ設定"
 	End Sub
 
-	Private Sub FrmSelCommPort_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	'表示されるたびにポートを一覧にする
+	Private Sub FrmSelCommPort_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
 		Dim i As Integer
 		Dim intNo As Short
+
+		If Not Me.Visible Then Exit Sub
 
 		M_strPorts = System.IO.Ports.SerialPort.GetPortNames()
 		System.Array.Sort(M_strPorts)

@@ -43,13 +43,19 @@ Friend Class FrmSendData21
 		Me.ClientSize = New System.Drawing.Size(352, 68)
 	End Sub
 
-	Private Sub FrmSendData21_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+	'表示されるたびに転送する
+	Private Sub FrmSendData21_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+		If Not Me.Visible Then Exit Sub
 		If M_IsReadMode Then
 			Me.Text = "本体から設定を読み込む"
 		Else
 			Me.Text = "設定内容の転送"
 		End If
 		lblMsg.Text = "通信中です。しばらくお待ちください。"
+		Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf StartTransfer))
+	End Sub
+
+	Private Sub StartTransfer()
 		Me.Refresh()
 		Call DoTransfer()
 		Me.Close()
