@@ -99,3 +99,21 @@ Friend Module UI
         Raise(frm.TabControl1, "OnClick", EventArgs.Empty)
     End Sub
 End Module
+
+Friend Module FileDialogs
+    ''' <summary>Answers the next file dialog with strPath, as typing the name and pressing Save or Open does.</summary>
+    Public Sub AnswerFileDialog(ByVal strPath As String)
+        UI.DialogHandlers("DialogForm") = Sub(dlg)
+                                              UI.DialogHandlers.Remove("DialogForm")
+                                              dlg.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)).Text = strPath
+                                              dlg.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                                          End Sub
+    End Sub
+End Module
+
+Friend Module Clicks
+    ''' <summary>Ticks or unticks a check box as a click does (Mono raises CheckStateChanged only then).</summary>
+    Public Sub Tick(ByVal chk As CheckBox)
+        UI.Raise(chk, "OnClick", EventArgs.Empty)
+    End Sub
+End Module

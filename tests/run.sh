@@ -20,7 +20,7 @@ sleep 1
 out=tests/bin/Debug/net48
 WL21MM_TEST_PORT=/dev/ttyUSB90 WL21MM_TEST_SILENT_PORT=/dev/ttyUSB91 WL21MM_TEST_STATE="$work/state.txt" \
 LD_PRELOAD="$PWD/stubs/WL21MMDevice/bin/Debug/net48/libptyioctl.so" DISPLAY="$display" MONO_IOMAP=all \
-    mono "$out/xunit.console.exe" "$out/WL21MM.Tests.dll" -noappdomain -noshadow -xml "$work/result.xml" "$@"
+    mono --debug "$out/xunit.console.exe" "$out/WL21MM.Tests.dll" -noappdomain -noshadow -xml "$work/result.xml" "$@"
 rc=$?
 python3 - "$work/result.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
