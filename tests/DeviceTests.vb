@@ -43,7 +43,7 @@ Public Class DeviceTests
                    ChoosePort(frm, M_strPort)
                    UI.ClickTab(frm, 1)
                    UI.Ctl(Of TextBox)(frm, "_txtTelNum_1").Text = "0312345678"
-                   Clicks.Tick(UI.Ctl(Of CheckBox)(frm, "chkIN3_1"))
+                   UI.Tick(UI.Ctl(Of CheckBox)(frm, "chkIN3_1"))
                    frm.txtSyozaiti.Text = "東京都千代田区"
                    frm.MnuSendData_Click(Nothing, EventArgs.Empty)
                    Assert.Equal({"設定内容を本体に転送しました。"}, UI.Messages.ToArray())
@@ -74,7 +74,7 @@ Public Class DeviceTests
 
                    UI.ClickTab(frm, 1)
                    UI.Ctl(Of TextBox)(frm, "_txtTelNum_1").Text = "0312345678"
-                   Clicks.Tick(UI.Ctl(Of CheckBox)(frm, "chkIN1_1"))
+                   UI.Tick(UI.Ctl(Of CheckBox)(frm, "chkIN1_1"))
                    UI.Messages.Clear()
                    frm.MnuSendData_Click(Nothing, EventArgs.Empty)
                    Assert.Equal({G_NOCOMNO_MESS}, UI.Messages.ToArray())

@@ -16,7 +16,7 @@ Public Class EditTests
                    txtTel.Text = "0312345678"
                    Assert.All(M_strRow1, Sub(n) Assert.True(UI.Ctl(Of CheckBox)(frm, n).Enabled))
                    Assert.False(UI.Ctl(Of CheckBox)(frm, "chkIN1_2").Enabled)
-                   Clicks.Tick(UI.Ctl(Of CheckBox)(frm, "chkIN1_1"))
+                   UI.Tick(UI.Ctl(Of CheckBox)(frm, "chkIN1_1"))
                    Assert.True(udtWL21MMNowCfg.blnIN1(1))
                    Assert.False(udtWL21MMNowCfg.blnIN1(2))
 
@@ -78,9 +78,9 @@ Public Class EditTests
                    frm.rdbJidouAny.Checked = True
                    Assert.Equal(2S, udtWL21MMNowCfg.intJidouTyakusin)
 
-                   Clicks.Tick(frm.chkInAB8)
+                   UI.Tick(frm.chkInAB8)
                    Assert.Equal(1S, udtWL21MMNowCfg.intSettenType(8))
-                   Clicks.Tick(frm.chkInAB8)
+                   UI.Tick(frm.chkInAB8)
                    Assert.Equal(0S, udtWL21MMNowCfg.intSettenType(8))
                    frm.nudIN8.Value = 1500
                    Assert.Equal(1500, udtWL21MMNowCfg.lngChatTime(8))
@@ -98,7 +98,7 @@ Public Class EditTests
                    UI.ClickTab(frm, 0)
                    Assert.False(frm.cmbTeikiDay.Enabled)
                    UI.ClickTab(frm, 2)
-                   Clicks.Tick(UI.Ctl(Of CheckBox)(frm, "chkTeikiSMS_2"))
+                   UI.Tick(UI.Ctl(Of CheckBox)(frm, "chkTeikiSMS_2"))
                    Assert.True(udtWL21MMNowCfg.blnTeikiSMS(2))
                    UI.ClickTab(frm, 0)
                    Assert.True(frm.cmbTeikiDay.Enabled)

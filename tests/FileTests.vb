@@ -18,26 +18,26 @@ Public Class FileTests
                    Dim strPath = NewIniPath()
                    UI.ClickTab(frm, 1)
                    UI.Ctl(Of TextBox)(frm, "_txtTelNum_1").Text = "0312345678"
-                   Clicks.Tick(UI.Ctl(Of CheckBox)(frm, "chkIN2_1"))
-                   Clicks.Tick(UI.Ctl(Of CheckBox)(frm, "chkZenOrTei_1"))
+                   UI.Tick(UI.Ctl(Of CheckBox)(frm, "chkIN2_1"))
+                   UI.Tick(UI.Ctl(Of CheckBox)(frm, "chkZenOrTei_1"))
                    UI.ClickTab(frm, 2)
                    frm.txtTelNumSMS1.Text = "09011112222"
-                   Clicks.Tick(UI.Ctl(Of CheckBox)(frm, "chkINSMS4_1"))
-                   Clicks.Tick(UI.Ctl(Of CheckBox)(frm, "chkTeikiSMS_1"))
+                   UI.Tick(UI.Ctl(Of CheckBox)(frm, "chkINSMS4_1"))
+                   UI.Tick(UI.Ctl(Of CheckBox)(frm, "chkTeikiSMS_1"))
                    UI.ClickTab(frm, 0)
                    frm.cmbTeikiDay.SelectedIndex = 15
                    frm.cmbTeikiTime.SelectedIndex = 9
                    frm.nudIN3.Value = 1000
-                   Clicks.Tick(frm.chkInAB5)
+                   UI.Tick(frm.chkInAB5)
                    frm.rdbJidouSitei.Checked = True
                    frm.txtJidouNo2.Text = "0451234567"
-                   Clicks.Tick(frm.shkSMSKobetu)
+                   UI.Tick(frm.shkSMSKobetu)
                    frm.rdbTuujouKobetu.Checked = True
                    UI.ClickTab(frm, 3)
                    UI.Ctl(Of TextBox)(frm, "_txtMessage_3").Text = "正面玄関"
                    frm.txtHassei.Text = "★発報"
 
-                   FileDialogs.AnswerFileDialog(strPath)
+                   UI.AnswerFileDialog(strPath)
                    frm.MnuMakeConfigFile_Click(Nothing, EventArgs.Empty)
                    Dim strIni = IniText(strPath)
                    Assert.Contains("電話番号1=0312345678", strIni)
@@ -53,7 +53,7 @@ Public Class FileTests
                    Assert.Equal(200D, frm.nudIN3.Value)
                    Assert.True(frm.rdbNoJidou.Checked)
 
-                   FileDialogs.AnswerFileDialog(strPath)
+                   UI.AnswerFileDialog(strPath)
                    frm.MnuOpenConfigFile_Click(Nothing, EventArgs.Empty)
                    Assert.Equal("0312345678", UI.Ctl(Of TextBox)(frm, "_txtTelNum_1").Text)
                    Assert.True(UI.Ctl(Of CheckBox)(frm, "chkIN2_1").Checked)
@@ -83,7 +83,7 @@ Public Class FileTests
                    Dim strBackup = IO.Path.Combine(Global.WL21MM.My.MyProject.Application.Info.DirectoryPath, "backup.ini")
                    UI.ClickTab(frm, 1)
                    UI.Ctl(Of TextBox)(frm, "_txtTelNum_1").Text = "0311111111"
-                   FileDialogs.AnswerFileDialog(strPath)
+                   UI.AnswerFileDialog(strPath)
                    frm.MnuMakeConfigFile_Click(Nothing, EventArgs.Empty)
                    Dim strFormer = IniText(strPath)
 
@@ -101,7 +101,7 @@ Public Class FileTests
                    Dim frm = UI.StartApp()
                    Dim strPath = NewIniPath()
                    IO.File.WriteAllText(strPath, "[設定]" & vbCrLf & "White Lock の機種=3" & vbCrLf & "電話番号1=0399999999" & vbCrLf, Text.Encoding.GetEncoding(932))
-                   FileDialogs.AnswerFileDialog(strPath)
+                   UI.AnswerFileDialog(strPath)
                    frm.MnuOpenConfigFile_Click(Nothing, EventArgs.Empty)
                    Assert.Equal({"WL21MM の設定ファイルではありません。", strPath & "は開けませんでした"}, UI.Messages.ToArray())
                    Assert.Equal("", udtWL21MMNowCfg.strTelNumb(1))

@@ -98,9 +98,7 @@ Friend Module UI
         frm.TabControl1.SelectedIndex = intIndex
         Raise(frm.TabControl1, "OnClick", EventArgs.Empty)
     End Sub
-End Module
 
-Friend Module FileDialogs
     ''' <summary>Answers the next file dialog with strPath, as typing the name and pressing Save or Open does.</summary>
     Public Sub AnswerFileDialog(ByVal strPath As String)
         UI.DialogHandlers("DialogForm") = Sub(dlg)
@@ -109,9 +107,7 @@ Friend Module FileDialogs
                                               dlg.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
                                           End Sub
     End Sub
-End Module
 
-Friend Module Clicks
     ''' <summary>Ticks or unticks a check box as a click does (Mono raises CheckStateChanged only then).</summary>
     Public Sub Tick(ByVal chk As CheckBox)
         UI.Raise(chk, "OnClick", EventArgs.Empty)
