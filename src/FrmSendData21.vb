@@ -84,6 +84,7 @@ Friend Class FrmSendData21
 			End If
 		Catch ex As System.Exception
 			ErrMsg(Err.Number, ex.Message, "FrmSendData21.", 0)
+			FrmDontShow.G_showLogMsg()
 			blnOK = False
 		Finally
 			If Not objPort Is Nothing Then objPort.Close()

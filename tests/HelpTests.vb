@@ -25,14 +25,15 @@ Public Class HelpTests
                    Dim frm = UI.StartApp()
                    useComName = "/dev/wl21mm-no-such-port"
                    useComNo = 1
-                   frm.MnuReadTransFile_Click(Nothing, EventArgs.Empty)
-                   Assert.Equal({G_TUUSINFRR_MESS}, UI.Messages.ToArray())
                    Dim frmLog = Global.WL21MM.My.MyProject.Forms.FrmDontShow
                    UI.Raise(frm, "OnKeyDown", New KeyEventArgs(Keys.D Or Keys.Control))
                    Assert.False(frmLog.Visible)
                    UI.Raise(frm, "OnKeyDown", New KeyEventArgs(Keys.D Or Keys.Control Or Keys.Shift))
                    Assert.True(frmLog.Visible)
-                   Assert.Contains("FrmSendData21.", frmLog.txtLog.Text)
+                   Dim strBefore As String = frmLog.txtLog.Text
+                   frm.MnuReadTransFile_Click(Nothing, EventArgs.Empty)
+                   Assert.Equal({G_TUUSINFRR_MESS}, UI.Messages.ToArray())
+                   Assert.Contains("FrmSendData21.", frmLog.txtLog.Text.Substring(strBefore.Length))
                    frmLog.Close()
                End Sub)
     End Sub
