@@ -220,7 +220,7 @@ Partial Friend Class frmWL21MM
         ' An empty prefix or an empty number is allowed and is not checked further.
         If Len(strTelNum) = 0 Then
         ElseIf Len(strTelNum) > 8 Then
-            strMessage = strMessage & "通報先" & intCount & "：電話番号の先頭に付加する番号は" & 8 & "桁まで設定できます。" & vbNewLine
+            strMessage = strMessage & "電話番号の先頭に付加する番号は" & 8 & "桁まで設定できます。" & vbNewLine
             If blnErr = False Then
                 SelectTab1()
                 txtTelHead.Focus()
@@ -259,16 +259,16 @@ Partial Friend Class frmWL21MM
             ElseIf Len(strTelNum) > 24 Then
                 strMessage = strMessage & "通報先" & intCount & "：電話番号は" & 24 & "桁まで設定できます。" & vbNewLine
                 If blnErr = False Then
-                    SelectTab1()
-                    txtTelNum(intCount).Focus()
+                    SelectTab3()
+                    txtTelNumSMS(intCount - 1).Focus()
                 End If
                 blnErr = True
             Else
                 If G_slstIgnoreList.IndexOf(VB.Right(strTelNum, 8)) <> -1 Then
                     strMessage = strMessage & "通報先" & intCount & "：この電話番号は登録できません。" & vbNewLine
                     If blnErr = False Then
-                        SelectTab1()
-                        txtTelNum(intCount).Focus()
+                        SelectTab3()
+                        txtTelNumSMS(intCount - 1).Focus()
                     End If
                     blnErr = True
                 End If

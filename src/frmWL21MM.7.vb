@@ -328,6 +328,7 @@ Partial Friend Class frmWL21MM
         ToolTip2.RemoveAll()
         ' An inactive tooltip stays hidden until a MouseMove handler sets Active to True again.
         ToolTip2.Active() = False
+        Me.shkSMSKobetuIn = False
 
     End Sub
     '-------------------------------------------------------------------------------
@@ -394,6 +395,8 @@ Partial Friend Class frmWL21MM
 
         ToolTip3.RemoveAll()
         ToolTip3.Active = False
+        Me.cmbTeikiDayIn = False
+        Me.cmbTeikiTimeIn = False
 
     End Sub
     '-------------------------------------------------------------------------------
@@ -465,6 +468,7 @@ Partial Friend Class frmWL21MM
     '   Description : 自動着信からマウスが離れた時に発生するイベント
     '-------------------------------------------------------------------------------
     Private Sub GroupBox7_MouseLeave(sender As Object, e As EventArgs) Handles GroupBox7.MouseLeave
+        Dim i As Integer
         ToolTip2.RemoveAll()
         ToolTip2.Active = False
         ToolTip3.RemoveAll()
@@ -477,6 +481,9 @@ Partial Friend Class frmWL21MM
         ToolTip6.Active = False
         ToolTip7.RemoveAll()
         ToolTip7.Active = False
+        For i = 0 To UBound(txtJidouNoIn)
+            Me.txtJidouNoIn(i) = False
+        Next i
     End Sub
     '-------------------------------------------------------------------------------
     '   Method Name : GroupBox7_MouseMove
@@ -603,6 +610,16 @@ Partial Friend Class frmWL21MM
         ToolTip10.Active = False
         ToolTip11.RemoveAll()
         ToolTip11.Active = False
+        chkINSMS1In(0) = False
+        chkINSMS2In(0) = False
+        chkINSMS3In(0) = False
+        chkINSMS4In(0) = False
+        chkINSMS5In(0) = False
+        chkINSMS6In(0) = False
+        chkINSMS7In(0) = False
+        chkINSMS8In(0) = False
+        chkTeikiSMSIn(0) = False
+        chkTeihukuSMSIN(0) = False
     End Sub
     '-------------------------------------------------------------------------------
     '   Method Name : GpbSMSTel1_MouseMove
@@ -860,6 +877,16 @@ Partial Friend Class frmWL21MM
         ToolTip10.Active = False
         ToolTip11.RemoveAll()
         ToolTip11.Active = False
+        chkINSMS1In(1) = False
+        chkINSMS2In(1) = False
+        chkINSMS3In(1) = False
+        chkINSMS4In(1) = False
+        chkINSMS5In(1) = False
+        chkINSMS6In(1) = False
+        chkINSMS7In(1) = False
+        chkINSMS8In(1) = False
+        chkTeikiSMSIn(1) = False
+        chkTeihukuSMSIN(1) = False
 
     End Sub
 

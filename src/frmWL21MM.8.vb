@@ -55,8 +55,8 @@ Partial Friend Class frmWL21MM
                     ' at y 310.
                     ToolTip2.Show("通報先２のSMS電話番号が設定されているときに有効です。" & vbCrLf & "チェックされた入力を監視し通報します。", Me, INSMSLeft1, INSMSTop1 + 50, intTtpTime)
                     ' The flag makes Show run once per entry into the box. Without it, every
-                    ' MouseMove inside the box would show the tip again. It is cleared only in the
-                    ' else branch below.
+                    ' MouseMove inside the box would show the tip again. It is cleared in the else
+                    ' branch below and when the pointer leaves the group.
                     chkINSMS1In(1) = True
                 End If
             Else
@@ -232,8 +232,8 @@ Partial Friend Class frmWL21MM
 
     ''' <summary>
     ''' Hides all ten tooltips when the cursor leaves, because each ToolTip is shared by every
-    ''' recipient group box. The flags ending in In are not touched here; only the else branches in
-    ''' the MouseMove handlers clear them.
+    ''' recipient group box. This group's flags ending in In are cleared too, so the tip shows again
+    ''' when the pointer comes back onto a box.
     ''' </summary>
     Private Sub GpbSMSTel3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gpbSMSTel3.MouseLeave
         ToolTip2.RemoveAll()
@@ -256,6 +256,16 @@ Partial Friend Class frmWL21MM
         Me.ToolTip10.Active = False
         ToolTip11.RemoveAll()
         Me.ToolTip11.Active = False
+        chkINSMS1In(2) = False
+        chkINSMS2In(2) = False
+        chkINSMS3In(2) = False
+        chkINSMS4In(2) = False
+        chkINSMS5In(2) = False
+        chkINSMS6In(2) = False
+        chkINSMS7In(2) = False
+        chkINSMS8In(2) = False
+        chkTeikiSMSIn(2) = False
+        chkTeihukuSMSIN(2) = False
     End Sub
 
     ''' <summary>
@@ -463,7 +473,7 @@ Partial Friend Class frmWL21MM
     End Sub
 
     ''' <summary>
-    ''' Same clearing as for gpbSMSTel3: all ten tooltips are hidden and no flags are changed.
+    ''' Same clearing as for gpbSMSTel3: all ten tooltips are hidden and this group's flags cleared.
     ''' </summary>
     Private Sub GpbSMSTel4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gpbSMSTel4.MouseLeave
         ToolTip2.RemoveAll()
@@ -486,6 +496,16 @@ Partial Friend Class frmWL21MM
         Me.ToolTip10.Active = False
         ToolTip11.RemoveAll()
         Me.ToolTip11.Active = False
+        chkINSMS1In(3) = False
+        chkINSMS2In(3) = False
+        chkINSMS3In(3) = False
+        chkINSMS4In(3) = False
+        chkINSMS5In(3) = False
+        chkINSMS6In(3) = False
+        chkINSMS7In(3) = False
+        chkINSMS8In(3) = False
+        chkTeikiSMSIn(3) = False
+        chkTeihukuSMSIN(3) = False
     End Sub
 
     ''' <summary>
@@ -690,8 +710,8 @@ Partial Friend Class frmWL21MM
     End Sub
 
     ''' <summary>
-    ''' Same clearing of all ten shared tooltips on leaving this group box. The flags ending in In
-    ''' are left as they are.
+    ''' Same clearing of all ten shared tooltips on leaving this group box, and of this group's
+    ''' flags ending in In.
     ''' </summary>
     Private Sub GpbSMSTel5_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gpbSMSTel5.MouseLeave
         ToolTip2.RemoveAll()
@@ -714,6 +734,16 @@ Partial Friend Class frmWL21MM
         Me.ToolTip10.Active = False
         ToolTip11.RemoveAll()
         Me.ToolTip11.Active = False
+        chkINSMS1In(4) = False
+        chkINSMS2In(4) = False
+        chkINSMS3In(4) = False
+        chkINSMS4In(4) = False
+        chkINSMS5In(4) = False
+        chkINSMS6In(4) = False
+        chkINSMS7In(4) = False
+        chkINSMS8In(4) = False
+        chkTeikiSMSIn(4) = False
+        chkTeihukuSMSIN(4) = False
     End Sub
 
 End Class

@@ -56,8 +56,8 @@ Partial Friend Class frmWL21MM
             If intCusorX > intChkXIn1 And intCusorX < intChkXIn1 + chkINSMS1(4).Size.Width And _
                 intCusorY > intChkYIn1 And intCusorY < intChkYIn1 + chkINSMS1(4).Size.Height Then   'マウスカーソルがオブジェクトの上にあるとき
                 ' The flag stops the tooltip from being shown again on every mouse move while the
-                ' pointer stays on the box. It is cleared only when the pointer moves off this box
-                ' while still inside the group.
+                ' pointer stays on the box. It is cleared when the pointer moves off this box or
+                ' leaves the group.
                 If chkINSMS1In(4) = False Then                                       'フラグが"False"の場合
 
                     ' Active is set False whenever this tip is hidden, and an inactive ToolTip
@@ -250,7 +250,8 @@ Partial Friend Class frmWL21MM
 
     ''' <summary>
     ''' Hides every SMS row tooltip when the pointer leaves gpbSMSTel6. The same ToolTip objects
-    ''' serve the gpbSMSTel5 rows, so a tip shown for recipient 5 is hidden here as well.
+    ''' serve the gpbSMSTel5 rows, so a tip shown for recipient 5 is hidden here as well. This
+    ''' group's flags are cleared, so the tip shows again when the pointer comes back onto a box.
     ''' </summary>
     Private Sub GpbSMSTel6_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gpbSMSTel6.MouseLeave
         ToolTip2.RemoveAll()
@@ -273,6 +274,16 @@ Partial Friend Class frmWL21MM
         ToolTip10.Active = False                                             '表示されていたら消す
         ToolTip11.RemoveAll()
         ToolTip11.Active = False                                             '表示されていたら消す
+        chkINSMS1In(5) = False
+        chkINSMS2In(5) = False
+        chkINSMS3In(5) = False
+        chkINSMS4In(5) = False
+        chkINSMS5In(5) = False
+        chkINSMS6In(5) = False
+        chkINSMS7In(5) = False
+        chkINSMS8In(5) = False
+        chkTeikiSMSIn(5) = False
+        chkTeihukuSMSIN(5) = False
     End Sub
 
     ''' <summary>
@@ -500,6 +511,8 @@ Partial Friend Class frmWL21MM
         ToolTip2.Active = False                                             '表示されていたら消す
         ToolTip3.RemoveAll()
         ToolTip3.Active = False                                             '表示されていたら消す
+        rdbTuujouKobetuIn = False
+        rdbTuuhouAllIn = False
     End Sub
 
     ''' <summary>

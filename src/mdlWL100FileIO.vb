@@ -849,7 +849,8 @@ proc_err:
     ''' Writes udtWL21MMNowCfg to strFileName. If the file exists and blnOverWrite is False, the
     ''' user is asked. On "No" the function returns -1 and clears strFileName, which the caller sees
     ''' through ByRef. Before overwriting, the old file is copied to backup.ini in the application
-    ''' folder and then deleted. Returns 0 at the normal end and -1 on any runtime error.
+    ''' folder and then deleted. When that copy fails or is aborted, the old file is kept and the
+    ''' function returns -1. Returns 0 at the normal end and -1 on any runtime error.
     ''' </summary>
     Public Function SaveConfigFile(ByRef strFileName As String, ByRef blnOverWrite As Boolean, ByRef lngHwnd As Integer) As Short
         On Error GoTo proc_err
@@ -888,6 +889,11 @@ proc_err:
                     ' suppress.
                     udtFileOp.lpszProgressTitle = System.Runtime.InteropServices.Marshal.StringToCoTaskMemAnsi("設定ファイルのバックアップ")
                     ret = SHFileOperation(udtFileOp)
+                    System.Runtime.InteropServices.Marshal.FreeCoTaskMem(udtFileOp.pFrom)
+                    System.Runtime.InteropServices.Marshal.FreeCoTaskMem(udtFileOp.pTo)
+                    System.Runtime.InteropServices.Marshal.FreeCoTaskMem(udtFileOp.lpszProgressTitle)
+                    ' バックアップできなかった（失敗・中止）ときは元のファイルを残して終了する
+                    If ret <> 0 Or udtFileOp.fAnyOperationsAborted Then Return -1
                     ' With the original gone, the Dir test below finds no file and the write goes
                     ' ahead. If the file were still there, nothing would be written.
                     FileSystem.Kill(strFileName)
@@ -918,6 +924,10 @@ proc_err:
                         udtFileOp.hNameMappings = IntPtr.Zero
                         udtFileOp.lpszProgressTitle = System.Runtime.InteropServices.Marshal.StringToCoTaskMemAnsi("設定ファイルの書き込み")
                         ret = SHFileOperation(udtFileOp)
+                        System.Runtime.InteropServices.Marshal.FreeCoTaskMem(udtFileOp.pFrom)
+                        System.Runtime.InteropServices.Marshal.FreeCoTaskMem(udtFileOp.pTo)
+                        System.Runtime.InteropServices.Marshal.FreeCoTaskMem(udtFileOp.lpszProgressTitle)
+                        If ret <> 0 Or udtFileOp.fAnyOperationsAborted Then Return -1
                         FileSystem.Kill(strFileName)
                     End If
                 End If

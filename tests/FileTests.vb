@@ -101,11 +101,15 @@ Public Class FileTests
                    Dim frm = UI.StartApp()
                    Dim strPath = NewIniPath()
                    IO.File.WriteAllText(strPath, "[設定]" & vbCrLf & "White Lock の機種=3" & vbCrLf & "電話番号1=0399999999" & vbCrLf, Text.Encoding.GetEncoding(932))
+                   UI.ClickTab(frm, 3)
+                   frm.txtSyozaiti.Text = "本社"
+                   UI.MsgBoxAnswer = DialogResult.No
                    UI.AnswerFileDialog(strPath)
                    frm.MnuOpenConfigFile_Click(Nothing, EventArgs.Empty)
-                   Assert.Equal({"WL21MM の設定ファイルではありません。", strPath & "は開けませんでした"}, UI.Messages.ToArray())
+                   Assert.Equal({"設定内容の変更があります。" & vbNewLine & "現在の設定を保存しますか？", "WL21MM の設定ファイルではありません。", strPath & "は開けませんでした"}, UI.Messages.ToArray())
                    Assert.Equal("", udtWL21MMNowCfg.strTelNumb(1))
-                   Assert.Equal("ホワイトロック２１ＭＭ", frm.txtSyozaiti.Text)
+                   Assert.Equal("本社", udtWL21MMNowCfg.strSyozaiti)
+                   Assert.Equal("本社", frm.txtSyozaiti.Text)
                    Assert.Equal("", G_strEditFileName)
                End Sub)
     End Sub
