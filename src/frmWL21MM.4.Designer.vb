@@ -1,4 +1,0 @@
-Partial Class frmWL21MM
-    Inherits System.Windows.Forms.Form
-
-End Class
