@@ -1,4 +1,4 @@
-#Region "01:使用する名前空間の定義"
+#Region "使用する名前空間の定義"
 Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
@@ -6,9 +6,6 @@ Imports VB = Microsoft.VisualBasic
 
 Partial Friend Class frmWL21MM
 	Inherits System.Windows.Forms.Form
-
-#Region "18:文字数制限用変数"
-#End Region
 
 	'初期化ファイルから文字数制限を読み込む
 	Private Sub ReadMojiLimit()
