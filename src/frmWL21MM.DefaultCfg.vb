@@ -14,7 +14,7 @@ Partial Friend Class frmWL21MM
 		
 		f.Path = GetCfgFileName()
 		f.Read()
-		f.Section = "文字数制限"
+		f.Section = GSTR_MOJI_LIMIT_SECTION
 		
 		' The flag is cleared while the list is replaced and then restored to its earlier value,
 		' so the caller's setting is kept.
@@ -41,10 +41,10 @@ Partial Friend Class frmWL21MM
 		ini.Path = mdlWL100FileIO.GetCfgFileName()
 		ini.Read()
 		' Only device type 5 reads section A; every other type reads section D.
-		ini.Section = IIf(G_intEditWlType = 5, "手順文字列Ａ", "手順文字列Ｄ")
+		ini.Section = IIf(G_intEditWlType = WL21MMA, GSTR_PROCESS_STRING_A_SECTION, GSTR_PROCESS_STRING_D_SECTION)
 		' A missing key leaves the command as an empty string.
-		M_sFreeTelCommand = ini.GetString("タダ電通報", "")
-		M_sToneModemCommand = ini.GetString("トーンモデム", "")
+		M_sFreeTelCommand = ini.GetString(GSTR_FREETEL_COMMAND, "")
+		M_sToneModemCommand = ini.GetString(GSTR_TONEMODEM_COMMAND, "")
 	End Sub
 	
 	'保守センタ一覧（位置 0 は未選択）
@@ -53,7 +53,7 @@ Partial Friend Class frmWL21MM
 		G_slstCenterNotes = New CStringList
 		G_slstCenterList.Add("")
 		G_slstCenterNotes.Add("")
-		Call ReadCfgList(IIf(G_intEditWlType = 5, GSTR_CENTER_INFO_A_SECTION, GSTR_CENTER_INFO_D_SECTION), G_slstCenterList, GSTR_CENTER_NOTES_SECTION, G_slstCenterNotes)
+		Call ReadCfgList(IIf(G_intEditWlType = WL21MMA, GSTR_CENTER_INFO_A_SECTION, GSTR_CENTER_INFO_D_SECTION), G_slstCenterList, GSTR_CENTER_NOTES_SECTION, G_slstCenterNotes)
 	End Sub
 
 	'留守番一覧（位置 0 は未選択）
@@ -62,14 +62,14 @@ Partial Friend Class frmWL21MM
 		G_slstAnswerNotes = New CStringList
 		G_slstAnswerList.Add("")
 		G_slstAnswerNotes.Add("")
-		Call ReadCfgList(IIf(G_intEditWlType = 5, GSTR_ANSWER_INFO_A_SECTION, GSTR_ANSWER_INFO_D_SECTION), G_slstAnswerList, IIf(G_intEditWlType = 5, GSTR_ANSWER_NOTES_A_SECTION, GSTR_ANSWER_NOTES_D_SECTION), G_slstAnswerNotes)
+		Call ReadCfgList(IIf(G_intEditWlType = WL21MMA, GSTR_ANSWER_INFO_A_SECTION, GSTR_ANSWER_INFO_D_SECTION), G_slstAnswerList, IIf(G_intEditWlType = WL21MMA, GSTR_ANSWER_NOTES_A_SECTION, GSTR_ANSWER_NOTES_D_SECTION), G_slstAnswerNotes)
 	End Sub
 
 	'プロバイダ（センター説明）とそのセンタ番号の一覧
 	Private Sub ReadProviderList()
 		M_slstProvider = New CStringList
 		M_slstProvCenter = New CStringList
-		Call ReadCfgList(IIf(G_intEditWlType = 5, GSTR_CENTER_INFO_A_SECTION, GSTR_CENTER_INFO_D_SECTION), M_slstProvCenter, GSTR_CENTER_NOTES_SECTION, M_slstProvider)
+		Call ReadCfgList(IIf(G_intEditWlType = WL21MMA, GSTR_CENTER_INFO_A_SECTION, GSTR_CENTER_INFO_D_SECTION), M_slstProvCenter, GSTR_CENTER_NOTES_SECTION, M_slstProvider)
 	End Sub
 
 	'登録できない電話番号の一覧

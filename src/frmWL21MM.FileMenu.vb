@@ -108,7 +108,7 @@ Partial Friend Class frmWL21MM
 		If TabControl1.SelectedIndex = 1 Then
 			' A row with no phone number has all its trigger checkboxes disabled, and they are
 			' enabled again as soon as a number is present.
-			For iCnt = 1 To 6
+			For iCnt = 1 To WL21MM_TEL_MAXNUM
 				bRet = IsTelNumber(udtWL21MMNowCfg.strTelNumb(iCnt))
 				
 				Frame2(iCnt).ForeColor = System.Drawing.ColorTranslator.FromOle(RGB(64, 64, 128))
@@ -158,7 +158,7 @@ Partial Friend Class frmWL21MM
 		'電話番号設定(SMS) 入力帳票ON
 		'==========================================================
 		If TabControl1.SelectedIndex = 2 Then
-			For iCnt = 1 To 6
+			For iCnt = 1 To WL21MM_TEL_MAXNUM
 				bRet = IsTelNumber(udtWL21MMNowCfg.strTelNumbSMS(iCnt))
 				
 				Dim blnKobetu As Boolean
@@ -304,7 +304,7 @@ Partial Friend Class frmWL21MM
 			lblNoSyozaiti.Text = CStr(iLen)
 			' The location text may be at most 25 characters. At 26 the count turns red, but the
 			' text is not cut.
-			If iLen <= 25 Then
+			If iLen <= SYOZAITI_INFO_MAX Then
 				lblNoSyozaiti.ForeColor = System.Drawing.SystemColors.ControlText
 			Else
 				lblNoSyozaiti.ForeColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 0, 0))
@@ -320,7 +320,7 @@ Partial Friend Class frmWL21MM
 			lblNoHassei.Text = CStr(iLen)
 			' The alarm-on and alarm-off headers allow 8 characters, and a count of 9 or more is
 			' shown in red.
-			If iLen <= 8 Then
+			If iLen <= HASSEI_HD_MAX Then
 				lblNoHassei.ForeColor = System.Drawing.SystemColors.ControlText
 			Else
 				lblNoHassei.ForeColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 0, 0))
@@ -334,7 +334,7 @@ Partial Friend Class frmWL21MM
 			End If
 			iLen = CountMojiSuu(sMsg)
 			lblNoKaijo.Text = CStr(iLen)
-			If iLen <= 8 Then
+			If iLen <= KAJO_HD_MAX Then
 				lblNoKaijo.ForeColor = System.Drawing.SystemColors.ControlText
 			Else
 				lblNoKaijo.ForeColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 0, 0))

@@ -34,8 +34,8 @@ Partial Friend Class frmWL21MM
 
         ' Only edit types 5 and 6 are handled by this screen; any other value is forced to 5
         ' before the settings are read.
-        If (Not (G_intEditWlType = 5)) And (Not (G_intEditWlType = 6)) Then
-            G_intEditWlType = 5
+        If (Not (G_intEditWlType = WL21MMA)) And (Not (G_intEditWlType = WL21MMD)) Then
+            G_intEditWlType = WL21MMA
         End If
 
         ' Stays False until the current config has been copied to the old one. This keeps phone
@@ -86,14 +86,14 @@ Partial Friend Class frmWL21MM
         ' Item 0 is blank, so the list index equals the day number, for example index 15 is day
         ' 15; days run 1 to 28 only.
         Me.cmbTeikiDay.Items.Add("")
-        For intI = 1 To 28
+        For intI = 1 To TEIKI_DAY_MAX
             Me.cmbTeikiDay.Items.Add(intI)
         Next intI
         Me.cmbTeikiTime.Items.Clear()
         ' Item 0 is blank, so hour h sits at index h + 1, for example 0 at index 1 and 23 at index
         ' 24.
         Me.cmbTeikiTime.Items.Add("")
-        For intI = 0 To 23
+        For intI = 0 To TEIKI_TIME_MAX
             Me.cmbTeikiTime.Items.Add(intI)
         Next intI
 
@@ -326,7 +326,7 @@ Partial Friend Class frmWL21MM
 
 
         ' txtTelNum is one based with six entries; element 0 stays Nothing.
-        ReDim Me.txtTelNum(6)
+        ReDim Me.txtTelNum(WL21MM_TEL_MAXNUM)
         Me.txtTelNum(1) = Me._txtTelNum_1
         Me.txtTelNum(2) = Me._txtTelNum_2
         Me.txtTelNum(3) = Me._txtTelNum_3
@@ -334,7 +334,7 @@ Partial Friend Class frmWL21MM
         Me.txtTelNum(5) = Me._txtTelNum_5
         Me.txtTelNum(6) = Me._txtTelNum_6
         ' Starts at 1 for the same reason as the message loop.
-        For intI = 1 To 6
+        For intI = 1 To WL21MM_TEL_MAXNUM
             AddHandler Me.txtTelNum(intI).Leave, AddressOf TxtTelNum_Leave
             AddHandler Me.txtTelNum(intI).TextChanged, AddressOf TxtTelNum_TextChanged
         Next intI

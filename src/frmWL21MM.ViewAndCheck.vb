@@ -14,7 +14,7 @@ Partial Friend Class frmWL21MM
         Dim i As Short
         IsUpdateControls = False
         txtTelHead.Text = udtWL21MMNowCfg.strTelHead
-        For i = 1 To 6
+        For i = 1 To WL21MM_TEL_MAXNUM
             txtTelNum(i).Text = udtWL21MMNowCfg.strTelNumb(i)
             chkIN1(i - 1).Checked = udtWL21MMNowCfg.blnIN1(i)
             chkIN2(i - 1).Checked = udtWL21MMNowCfg.blnIN2(i)
@@ -144,26 +144,26 @@ Partial Friend Class frmWL21MM
                                  ByVal eventArgs As System.EventArgs) Handles mnuSendData.Click
         'V1.50追加 ↓
         If ChkTelSetting() = -1 Then
-            MsgBox("通報先の電話番号が設定されていません。OKをクリックしてやり直してください")
+            MsgBox(G_NOTELNO_MESS)
             Exit Sub
         End If
         ' ChkSettingNew returns 1 when a voice destination has no alarm selected and 2 when an SMS
         ' destination has none.
         If ChkSettingNew() = 1 Then
-            MsgBox("音声通報先に警報の指定がありません。OKをクリックしてやり直してください")
+            MsgBox(G_NOTUUHOCHK_MESS)
             Exit Sub
         ElseIf ChkSettingNew() = 2 Then
-            MsgBox("SMS通報先に警報の指定がありません。OKをクリックしてやり直してください")
+            MsgBox(G_NOTUUHOCHKSMS_MESS)
             Exit Sub
         End If
         ' ChkSMSMess returns the name of the entry that has no message text, or "" when all have
         ' one.
         If ChkSMSMess() <> "" Then
-            MsgBox(ChkSMSMess() & "のメッセージ文がありません。OKをクリックしてやり直してください")
+            MsgBox(ChkSMSMess() & G_NOTSMSMESS_MESS)
             Exit Sub
         End If
         If ChkTeikiTimeSetting() = -1 Then
-            MsgBox("SMS定期通報時刻が設定されていません。OKをクリックしてやり直してください")
+            MsgBox(G_NOTEIKITIME_MESS)
             Exit Sub
         End If
         ' When GetIgnoreErrors is True, ChkSetting is skipped entirely and the data is sent as
@@ -219,8 +219,8 @@ Partial Friend Class frmWL21MM
         strTelNum = udtWL21MMNowCfg.strTelHead
         ' An empty prefix or an empty number is allowed and is not checked further.
         If Len(strTelNum) = 0 Then
-        ElseIf Len(strTelNum) > 8 Then
-            strMessage = strMessage & "電話番号の先頭に付加する番号は" & 8 & "桁まで設定できます。" & vbNewLine
+        ElseIf Len(strTelNum) > HEAD110_FIO_MAXLEN Then
+            strMessage = strMessage & "電話番号の先頭に付加する番号は" & HEAD110_FIO_MAXLEN & "桁まで設定できます。" & vbNewLine
             If blnErr = False Then
                 SelectTab1()
                 txtTelHead.Focus()
@@ -228,11 +228,11 @@ Partial Friend Class frmWL21MM
             blnErr = True
         End If
 
-        For intCount = 1 To 6
+        For intCount = 1 To WL21MM_TEL_MAXNUM
             strTelNum = udtWL21MMNowCfg.strTelNumb(intCount)
             If Len(strTelNum) = 0 Then
-            ElseIf Len(strTelNum) > 24 Then
-                strMessage = strMessage & "通報先" & intCount & "：電話番号は" & 24 & "桁まで設定できます。" & vbNewLine
+            ElseIf Len(strTelNum) > TEL110_FIO_MAXLEN Then
+                strMessage = strMessage & "通報先" & intCount & "：電話番号は" & TEL110_FIO_MAXLEN & "桁まで設定できます。" & vbNewLine
                 If blnErr = False Then
                     SelectTab1()
                     txtTelNum(intCount).Focus()
@@ -253,11 +253,11 @@ Partial Friend Class frmWL21MM
             End If
         Next intCount
 
-        For intCount = 1 To 6
+        For intCount = 1 To WL21MM_TEL_MAXNUM
             strTelNum = udtWL21MMNowCfg.strTelNumbSMS(intCount)
             If Len(strTelNum) = 0 Then
-            ElseIf Len(strTelNum) > 24 Then
-                strMessage = strMessage & "通報先" & intCount & "：電話番号は" & 24 & "桁まで設定できます。" & vbNewLine
+            ElseIf Len(strTelNum) > TEL110_FIO_MAXLEN Then
+                strMessage = strMessage & "通報先" & intCount & "：電話番号は" & TEL110_FIO_MAXLEN & "桁まで設定できます。" & vbNewLine
                 If blnErr = False Then
                     SelectTab3()
                     txtTelNumSMS(intCount - 1).Focus()
@@ -317,7 +317,7 @@ Partial Friend Class frmWL21MM
             lblNoSyozaiti.Text = lngIndx
             ' These limits match the tooltips: 25 characters for the location and 8 for each
             ' header.
-            If lngIndx > 25 Then
+            If lngIndx > SYOZAITI_INFO_MAX Then
                 strMessage = strMessage & lblSyozaiti.Text & "：文字数が設定数を超えています。" & vbNewLine
                 If blnErr = False Then
                     SelectTab4()
@@ -328,7 +328,7 @@ Partial Friend Class frmWL21MM
 
             lngIndx = CountMojiSuu(udtWL21MMNowCfg.strKeihouOnHd)
             lblNoHassei.Text = lngIndx
-            If lngIndx > 8 Then
+            If lngIndx > HASSEI_HD_MAX Then
                 strMessage = strMessage & lblHassei.Text & "：文字数が設定数を超えています。" & vbNewLine
                 If blnErr = False Then
                     SelectTab4()
@@ -339,7 +339,7 @@ Partial Friend Class frmWL21MM
 
             lngIndx = CountMojiSuu(udtWL21MMNowCfg.strKeihouOffHd)
             lblNoKaijo.Text = lngIndx
-            If lngIndx > 8 Then
+            If lngIndx > KAJO_HD_MAX Then
                 strMessage = strMessage & lblKaijo.Text & "：文字数が設定数を超えています。" & vbNewLine
                 If blnErr = False Then
                     SelectTab4()
@@ -408,13 +408,13 @@ UpdateConfigFileError:
         ToolTip1.SetToolTip(txtTelHead, "電話番号の先頭に付加する番号を入力します。")
         strSetText = "市外局番から電話番号を入力します。"
         strSetText = strSetText & "'-'(ﾊｲﾌﾝ)は入力不要です"
-        For i = 1 To 6
+        For i = 1 To WL21MM_TEL_MAXNUM
             ToolTip1.SetToolTip(txtTelNum(i), strSetText)
         Next i
         strSetText = "外部信号入力に接続する信号を選択します。"
         strSetText = strSetText & "a接点はチェック無し、b接点はチェックを入れます。"
         strSetText = strSetText & vbNewLine & "チェックを入れた信号は警報無しのとき、短絡状態でなければなりません"
-        For i = 1 To 8
+        For i = 1 To SETTEN_MAX_NUM
             ToolTip1.SetToolTip(chkInAB(i - 1), strSetText)
         Next i
 

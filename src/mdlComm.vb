@@ -39,7 +39,7 @@ Friend Module mdlComm
 	Public um01Ver As String
 	Public um01Ser As String
 	Public tmpEEPRD(300) As Byte
-	Public tmpEEPWD(175) As Byte
+	Public tmpEEPWD(G_EEP_MAX_NUM) As Byte
 	Public tmpSettenInputMsg(10) As String
 	Public tmpSettenInputMsg_old(10) As String
 	Public tmpEEPRNo As Byte

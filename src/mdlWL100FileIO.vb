@@ -1144,9 +1144,8 @@ proc_err:
         ElseIf C = "#" Then
             ConvChar2Num = 11
         ElseIf C = "," Then
-            ' MSG110_MAX_NUM is 12, so "," becomes nibble 12 (hex C), which DialNum2DialStr turns
-            ' back into ",".
-            ConvChar2Num = MSG110_MAX_NUM
+            ' "," becomes nibble 12 (hex C), which DialNum2DialStr turns back into ",".
+            ConvChar2Num = 12
         ElseIf C = "D" Then
             ConvChar2Num = 13
         ElseIf C = "E" Then
@@ -1288,7 +1287,7 @@ proc_err:
         ' Index 9 is the power-failure message and index 10 the periodic-report message, the
         ' positions ChkSMSMess checks.
         udtWL21MM.strSettenInputMsg(9) = "停電"
-        udtWL21MM.strSettenInputMsg(10) = GSTR_REGULARMAIL
+        udtWL21MM.strSettenInputMsg(10) = "定期通報"
         ' 指定日
         udtWL21MM.intSiteibi = 0
         ' 指定時刻     
@@ -1506,7 +1505,7 @@ proc_err:
         IsTelNumber = IsDialNumber(S)
         ' The string must also be 24 characters or fewer. Packed two per byte by TelNoToByteArray,
         ' 24 characters fill 12 bytes, the value of DIAL_BUFSIZE.
-        If Len(S) > 24 Then IsTelNumber = False
+        If Len(S) > TEL110_FIO_MAXLEN Then IsTelNumber = False
     End Function
 
 
@@ -1969,7 +1968,7 @@ proc_err:
                     If "" = udtWL21MMNowCfg.strSettenInputMsg(8) Then Return "入力８"        ' 入力8SMS通報先
                 End If
                 If True = udtWL21MMNowCfg.blnTeikiSMS(intLoopCnt) Then
-                    If "" = udtWL21MMNowCfg.strSettenInputMsg(10) Then Return GSTR_REGULARMAIL      ' 定期通報SMS通報先
+                    If "" = udtWL21MMNowCfg.strSettenInputMsg(10) Then Return "定期通報"      ' 定期通報SMS通報先
                 End If
                 If True = udtWL21MMNowCfg.blnTeihukuSMS(intLoopCnt) Then
                     If "" = udtWL21MMNowCfg.strSettenInputMsg(9) Then Return "停電・復電"    ' 停電・復電SMS通報先
