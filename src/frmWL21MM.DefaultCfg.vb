@@ -30,8 +30,6 @@ Partial Friend Class frmWL21MM
 		' In VB an empty name also equals vbNullString, so it gets the plain title.
 		If G_strEditFileName <> vbNullString Then
 			sTmp = G_strEditFileName & " - " & sTmp
-		Else
-			sTmp = sTmp
 		End If
 		Me.Text = sTmp
 	End Sub
@@ -104,11 +102,7 @@ Partial Friend Class frmWL21MM
 	End Sub
 	
 	Private Sub FrmWL21MM_KeyDown(ByVal eventSender As Object, ByVal eventArgs As KeyEventArgs) Handles Me.KeyDown
-		Dim KeyCode As Short = eventArgs.KeyCode
-		' KeyData keeps the modifier flags above bit 16, so integer division by &H10000 leaves
-		' them alone: Ctrl+Shift+D gives (&H20000 + &H10000 + &H44) \ &H10000 = 3.
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
-		If KeyCode = System.Windows.Forms.Keys.D Then
+		If eventArgs.KeyCode = System.Windows.Forms.Keys.D Then
 			' Both Ctrl and Shift must be held; Ctrl+D or Shift+D alone does nothing.
 			If eventArgs.Control And eventArgs.Shift Then
 				FrmDontShow.Show()

@@ -48,10 +48,8 @@ Partial Friend Class frmWL21MM
 
     Private Sub TxtSyozaiti_textChanged(sender As Object, _
                              e As EventArgs) Handles txtSyozaiti.TextChanged
-        Dim blnRtn As Boolean
-
         'テキストボックス(txtSyozaiti)の値が正しいかチェック
-        blnRtn = FTextBoxNumberCheckZ(txtSyozaiti)
+        Call FTextBoxNumberCheckZ(txtSyozaiti)
 
         'グローバル変数に格納 2007/08/05
 
@@ -62,10 +60,8 @@ Partial Friend Class frmWL21MM
     End Sub
     Private Sub TxtHassei_textChanged(sender As Object, _
                   e As EventArgs) Handles txtHassei.TextChanged
-        Dim blnRtn As Boolean
-
         'テキストボックス(txtHassei)の値が正しいかチェック
-        blnRtn = FTextBoxNumberCheckZ(txtHassei)
+        Call FTextBoxNumberCheckZ(txtHassei)
 
         'グローバル変数に格納 2007/08/05
         udtWL21MMNowCfg.strKeihouOnHd = txtHassei.Text
@@ -76,10 +72,8 @@ Partial Friend Class frmWL21MM
     End Sub
     Private Sub TxtKaijo_textChanged(sender As Object, _
      e As EventArgs) Handles txtKaijo.TextChanged
-        Dim blnRtn As Boolean
-
         'テキストボックス(txtKaijo)の値が正しいかチェック
-        blnRtn = FTextBoxNumberCheckZ(txtKaijo)
+        Call FTextBoxNumberCheckZ(txtKaijo)
 
         'グローバル変数に格納 2007/08/05
         udtWL21MMNowCfg.strKeihouOffHd = txtKaijo.Text
@@ -97,14 +91,12 @@ Partial Friend Class frmWL21MM
                                        e As EventArgs)
         Dim lngIndex As Short
 
-        Dim blnRtn As Boolean
-
         ' A box's position in txtMessage is also its slot in strSettenInputMsg, so the array order
         ' must follow the message slots.
         lngIndex = System.Array.IndexOf(txtMessage, sender)
 
         'テキストボックスの値が正しいかチェック
-        blnRtn = FTextBoxNumberCheckZ(txtMessage(lngIndex))
+        Call FTextBoxNumberCheckZ(txtMessage(lngIndex))
 
         'グローバル変数に格納 2007/08/05
         udtWL21MMNowCfg.strSettenInputMsg(lngIndex) = txtMessage(lngIndex).Text

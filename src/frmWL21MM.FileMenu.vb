@@ -55,9 +55,8 @@ Partial Friend Class frmWL21MM
 	Private Sub TxtJidouNo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 		
 		Dim Index As Short = CType(sender, System.Windows.Forms.TextBox).TabIndex
-		Dim bRet As Boolean
 		
-		bRet = FTextBoxNumberCheck(txtJidouNo(Index))
+		Call FTextBoxNumberCheck(txtJidouNo(Index))
 		'数値チェック OK?
 		If IsUpdateControls = True Then
 			' Text is copied into the settings only while IsUpdateControls is True, so filling the
@@ -88,7 +87,6 @@ Partial Friend Class frmWL21MM
 		Dim iCnt As Short
 		Dim sMsg As String
 		Dim iLen As Short
-		Dim bRet As Boolean
 		Dim blnold_UpdateControls As Boolean
 		
 		' IsUpdateControls is a re-entry guard. Setting control properties below can raise change
@@ -109,8 +107,6 @@ Partial Friend Class frmWL21MM
 			' A row with no phone number has all its trigger checkboxes disabled, and they are
 			' enabled again as soon as a number is present.
 			For iCnt = 1 To WL21MM_TEL_MAXNUM
-				bRet = IsTelNumber(udtWL21MMNowCfg.strTelNumb(iCnt))
-				
 				Frame2(iCnt).ForeColor = System.Drawing.ColorTranslator.FromOle(RGB(64, 64, 128))
 				
 				'電話番号の入力がなかった場合チェックボックスを使用不可とする
@@ -159,14 +155,6 @@ Partial Friend Class frmWL21MM
 		'==========================================================
 		If TabControl1.SelectedIndex = 2 Then
 			For iCnt = 1 To WL21MM_TEL_MAXNUM
-				bRet = IsTelNumber(udtWL21MMNowCfg.strTelNumbSMS(iCnt))
-				
-				Dim blnKobetu As Boolean
-				Dim blnZenkai As Boolean
-				
-				blnKobetu = False
-				blnZenkai = True
-				
 				'電話番号の入力がなかった場合チェックボックスを使用不可とする
 				'電話番号の入力がある場合チェックボックスを使用可能とする
 				If udtWL21MMNowCfg.strTelNumbSMS(iCnt) = "" Then
@@ -386,21 +374,18 @@ Partial Friend Class frmWL21MM
 	End Function
 	
 	Private Sub FrmWL21MM_FormClosing(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-		Dim Cancel As Boolean = eventArgs.Cancel
-		Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
 		Dim iRet As Short
 		iRet = UpdateConfigFile
 		' A return of -1 from UpdateConfigFile cancels the close and leaves the form open.
 		If iRet = -1 Then
-			Cancel = True
+			eventArgs.Cancel = True
 		Else
 			' FrmDontShow is closed only when the app is ending or the user closed the window, not
 			' for other close reasons.
-			If G_blnEndOfApp = True Or UnloadMode = System.Windows.Forms.CloseReason.UserClosing Then
+			If G_blnEndOfApp = True Or eventArgs.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
 				FrmDontShow.Close()
 			End If
 		End If
-		eventArgs.Cancel = Cancel
 	End Sub
 	
 	Public Sub MnuEndOfApp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuEndOfApp.Click

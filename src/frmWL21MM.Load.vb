@@ -697,12 +697,11 @@ Partial Friend Class frmWL21MM
     ''' </summary>
     Private Sub TxtTelNumSMS_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim intIndex As Short
-        Dim Desgn As Boolean
 
         ' Same slot rule as the checkboxes: TabIndex 1 to 6 picks txtTelNumSMS(TabIndex - 1) and
         ' strTelNumbSMS(TabIndex).
         intIndex = CType(sender, System.Windows.Forms.TextBox).TabIndex
-        Desgn = FTextBoxNumberCheck(Me.txtTelNumSMS(intIndex - 1))
+        Call FTextBoxNumberCheck(Me.txtTelNumSMS(intIndex - 1))
 
         ' The number check above runs on every change, but the config is only touched once Load
         ' has finished filling the controls. Otherwise the values pushed in by ViewSetData would

@@ -206,7 +206,6 @@ Partial Friend Class frmWL21MM
         ' found. Returns -1 if any error was found, otherwise 0.
         Dim lngIndx As Short
         Dim intCount As Short
-        Dim intLenSum As Short
         Dim blnErr As Boolean
         Dim strTelNum As String
         Dim strMessage As String
@@ -351,7 +350,7 @@ Partial Friend Class frmWL21MM
             ' Per-input message lengths are only shown in lblMojiSuu here and are not checked
             ' against a limit.
             For intMessID = 1 To UBound(udtWL21MMNowCfg.strSettenInputMsg)
-                lngIndx = intLenSum + CountMojiSuu(udtWL21MMNowCfg.strSettenInputMsg(intMessID))
+                lngIndx = CountMojiSuu(udtWL21MMNowCfg.strSettenInputMsg(intMessID))
                 lblMojiSuu(intMessID).Text = lngIndx
             Next intMessID
         End If
@@ -370,7 +369,6 @@ Partial Friend Class frmWL21MM
         ' other answer. If an error occurs before a value is assigned, the function returns the
         ' default 0.
         On Error GoTo UpdateConfigFileError
-        Dim wMod As Short
         Dim wAns As Short
         Dim strMsg As String
         wAns = 0
@@ -499,10 +497,9 @@ UpdateConfigFileError:
 
     Private Sub TxtTelHead_TextChanged(ByVal sender As Object, _
                                        ByVal e As System.EventArgs) Handles txtTelHead.TextChanged
-        Dim OK As Boolean
         ' The number check runs even while ViewSetData is filling the box. Only the config write
         ' below is skipped during that load.
-        OK = FTextBoxNumberCheck(txtTelHead)
+        Call FTextBoxNumberCheck(txtTelHead)
         If IsUpdateControls = False Then Exit Sub
         udtWL21MMNowCfg.strTelHead = txtTelHead.Text
         UpdateControls()
@@ -536,9 +533,8 @@ UpdateConfigFileError:
     Private Sub TxtTelNum_TextChanged(ByVal eventSender As System.Object, _
                                       ByVal eventArgs As System.EventArgs)
         Dim Index As Short
-        Dim OK As Boolean
         Index = Array.IndexOf(Me.txtTelNum, eventSender)
-        OK = FTextBoxNumberCheck(txtTelNum(Index))
+        Call FTextBoxNumberCheck(txtTelNum(Index))
         If IsUpdateControls = False Then Exit Sub
         ' The text is stored before the empty test, so deleting the whole number clears its flags
         ' as soon as the box becomes empty.

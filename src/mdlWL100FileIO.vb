@@ -645,7 +645,6 @@ Module mdlWL100FileIO
         Dim udtWL21MM As WL21MM_CFG
         Dim intLoopCnt As Short
         udtWL21MM = New WL21MM_CFG
-        Dim intFNo As Short
         Dim Dir As String
         Dim sMsg As String
 
@@ -660,9 +659,6 @@ Module mdlWL100FileIO
         Dir = FileSystem.Dir(strFileName)
         If Dir <> "" And Dir <> "." And Dir <> ".." Then
             ' ファイルが存在した場合。
-
-            ' ファイル番号取得
-            intFNo = FileSystem.FreeFile()
 
             If G_intEditWlType = WL21MMA Or G_intEditWlType = WL21MMD Then
                 ' 初期化
@@ -867,7 +863,6 @@ proc_err:
             ' blnOverWrite True skips the prompt, but the backup is still made.
             If blnOverWrite = True Then
                 If (G_intEditWlType = WL21MMA Or G_intEditWlType = WL21MMD) Then
-                    Dir = FileSystem.Dir(My.Application.Info.DirectoryPath & "\backup.ini")
                     ' The previous backup is removed first so the copy below never meets an
                     ' existing file. With fFlags 0, the shell then has no overwrite to confirm.
                     If "" <> FileSystem.Dir(My.Application.Info.DirectoryPath & "\backup.ini") Then
@@ -1105,7 +1100,6 @@ proc_err:
     ''' leaves every byte &amp;HFF.
     ''' </summary>
     Public Sub TelNoToByteArray(ByRef bytOut() As Byte, ByRef strTel As String)
-        Dim i As Short
         Dim intStrLoopCnt As Short
         Dim intArrLoopCnt As Short
         ' 配列を&HFFで初期化
