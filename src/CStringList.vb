@@ -26,7 +26,7 @@ Friend Class CStringList
 		IndexOf = M_lstItems.IndexOf(strItem)
 	End Function
 
-	Public Function GetObject_Renamed(ByVal intIndex As Integer) As String
-		GetObject_Renamed = M_lstItems(intIndex)
+	Public Function Item(ByVal intIndex As Integer) As String
+		Item = M_lstItems(intIndex)
 	End Function
 End Class

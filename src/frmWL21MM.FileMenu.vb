@@ -406,7 +406,7 @@ Partial Friend Class frmWL21MM
     ''' returns False.
     ''' </summary>
     Private Function DoFileOpen(ByRef sFile As String) As Boolean
-        On Error GoTo Err_Renamed
+        On Error GoTo proc_err
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         DoFileOpen = False
@@ -424,7 +424,7 @@ Partial Friend Class frmWL21MM
         End If
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Exit Function
-Err_Renamed:
+proc_err:
         Me.Cursor = System.Windows.Forms.Cursors.Default
         ErrMsg(Err.Number, Err.Description, MODULE_NAME, Erl())
         FrmDontShow.G_showLogMsg()
@@ -441,7 +441,7 @@ Err_Renamed:
 		' This runs before On Error, so an error raised here is not caught by the handler below.
 		MakeZenkaiTeidenTeiki()
 		
-		On Error GoTo Err_Renamed
+		On Error GoTo proc_err
 		' Both dialogs get the same settings so their file names stay in step between Save As and
 		' Open.
 		dlgFileActionOpen.DefaultExt = "*.INI"
@@ -468,7 +468,7 @@ Err_Renamed:
 		
 		If result = System.Windows.Forms.DialogResult.Cancel Then
 			'処理初期化
-			GoTo Exit_Renamed
+			GoTo proc_exit
 		End If
 		
 		' The open dialog then starts at the file just saved.
@@ -484,17 +484,17 @@ Err_Renamed:
 			
 			WL21MMCfgCopy(udtWL21MMNowCfg, udtWL21MMOldCfg)
 		End If
-Exit_Renamed: 
+proc_exit: 
         Me.Cursor = System.Windows.Forms.Cursors.Default
 		Exit Sub 
-Err_Renamed: 
+proc_err: 
         ' Error 2 is dropped without a message or log entry. Every other error is logged, and the
-        ' cursor is reset at Exit_Renamed.
+        ' cursor is reset at proc_exit.
         If Err.Number <> 2 Then
             ErrMsg(Err.Number, Err.Description, MODULE_NAME, Erl())
             FrmDontShow.G_showLogMsg()
         End If
-        Resume Exit_Renamed
+        Resume proc_exit
 	End Sub
 	
 	Public Sub MnuNewConfigFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuNewConfigFile.Click
@@ -517,7 +517,7 @@ Err_Renamed:
 		Dim iRet As Short
         Dim result As System.Windows.Forms.DialogResult
 		
-		On Error GoTo Err_Renamed
+		On Error GoTo proc_err
 		' UpdateConfigFile runs first, and a return of -1 stops the open before the dialog
 		' appears.
 		iRet = UpdateConfigFile
@@ -545,7 +545,7 @@ Err_Renamed:
 			
 			result = dlgFileActionOpen.ShowDialog()
 			If result = System.Windows.Forms.DialogResult.Cancel Then
-				GoTo Exit_Renamed
+				GoTo proc_exit
 			End If
 			
 			dlgFileActionSave.FileName = dlgFileActionOpen.FileName
@@ -558,29 +558,29 @@ Err_Renamed:
                 MsgBox(dlgFileActionOpen.FileName & "は開けませんでした", MsgBoxStyle.Exclamation, "WL21N設定")
             End If
         End If
-Exit_Renamed: 
+proc_exit: 
 		Exit Sub 
-Err_Renamed: 
+proc_err: 
         If Err.Number <> 2 Then
             ErrMsg(Err.Number, Err.Description, MODULE_NAME, Erl())
             FrmDontShow.G_showLogMsg()
         End If
 
-        Resume Exit_Renamed
+        Resume proc_exit
 	End Sub
 	
 	Public Sub MnuOverwriteFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOverwriteFile.Click
 		
 		MakeZenkaiTeidenTeiki()
 
-        On Error GoTo Err_Renamed
+        On Error GoTo proc_err
         Dim sDir As String = Dir(G_strEditFileName, FileAttribute.Normal)
         ' And binds tighter than Or, and the two "." / ".." tests are always true when sDir is "".
         ' In effect this falls back to Save As when there is no file name or the file no longer
         ' exists.
         If G_strEditFileName = "" Or sDir = "" And sDir <> "." And sDir <> ".." Then
             MnuMakeConfigFile_Click(mnuMakeConfigFile, New System.EventArgs())
-            GoTo Exit_Renamed
+            GoTo proc_exit
         End If
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -592,16 +592,16 @@ Err_Renamed:
         End If
 
 
-Exit_Renamed:
+proc_exit:
         Me.Cursor = System.Windows.Forms.Cursors.Default
 Exit Sub
-Err_Renamed:
+proc_err:
         If Err.Number <> 2 Then
             ErrMsg(Err.Number, Err.Description, MODULE_NAME, Erl())
             FrmDontShow.G_showLogMsg()
         End If
 
-        Resume Exit_Renamed
+        Resume proc_exit
 
 	End Sub
 	

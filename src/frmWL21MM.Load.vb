@@ -6,7 +6,7 @@ Partial Friend Class frmWL21MM
 	Inherits System.Windows.Forms.Form
 
     Private Sub FrmWL21MM_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim M_strEtcMess As String
+        Dim strEtcMess As String
 
         txtJidouNoIn.Initialize()
 
@@ -59,24 +59,24 @@ Partial Friend Class frmWL21MM
         blnUseCmbMsgMaxLen = False
 
         'ProsessMsg
-        M_strEtcMess = Chr(13) & Chr(10) & "本ソフトウェアは、非常通報装置 ( WhiteLock21MM ) の"
-        M_strEtcMess = M_strEtcMess & "動作設定を行います。"
-        M_strEtcMess = M_strEtcMess & "設定の前に、WhiteLock21MM 本体、"
-        M_strEtcMess = M_strEtcMess & "ＡＣアダプター、通信ケーブルを準備して下さい。" & Chr(13) & Chr(10)
-        M_strEtcMess = M_strEtcMess & "設定の手順：１．この画面の設定項目を入力、選択します。" & Chr(13) & Chr(10)
-        M_strEtcMess = M_strEtcMess & "　　　　　　　　２．画面上部のメニューから[通信ポート設定"
-        M_strEtcMess = M_strEtcMess & "(O)]を選択して通信ポートを決定します。" & Chr(13) & Chr(10)
-        M_strEtcMess = M_strEtcMess & "　　　　　　　　３．メニューから[設定データ転送(R)]を選択"
-        M_strEtcMess = M_strEtcMess & "します。" & Chr(13) & Chr(10)
-        lblProsessMsg.Text = M_strEtcMess
+        strEtcMess = Chr(13) & Chr(10) & "本ソフトウェアは、非常通報装置 ( WhiteLock21MM ) の"
+        strEtcMess = strEtcMess & "動作設定を行います。"
+        strEtcMess = strEtcMess & "設定の前に、WhiteLock21MM 本体、"
+        strEtcMess = strEtcMess & "ＡＣアダプター、通信ケーブルを準備して下さい。" & Chr(13) & Chr(10)
+        strEtcMess = strEtcMess & "設定の手順：１．この画面の設定項目を入力、選択します。" & Chr(13) & Chr(10)
+        strEtcMess = strEtcMess & "　　　　　　　　２．画面上部のメニューから[通信ポート設定"
+        strEtcMess = strEtcMess & "(O)]を選択して通信ポートを決定します。" & Chr(13) & Chr(10)
+        strEtcMess = strEtcMess & "　　　　　　　　３．メニューから[設定データ転送(R)]を選択"
+        strEtcMess = strEtcMess & "します。" & Chr(13) & Chr(10)
+        lblProsessMsg.Text = strEtcMess
         'Messinfo
-        M_strEtcMess = "メッセージを受信したとき、「ヘッダー」+「。」+「所在地情報」+「。」+「警報メッセージ」+「。」のように表示されます。" & Chr(13) & Chr(10)
-        M_strEtcMess = M_strEtcMess & "メッセージはすべて全角文字で入力してください。"
-        lblMessInfo.Text = M_strEtcMess
+        strEtcMess = "メッセージを受信したとき、「ヘッダー」+「。」+「所在地情報」+「。」+「警報メッセージ」+「。」のように表示されます。" & Chr(13) & Chr(10)
+        strEtcMess = strEtcMess & "メッセージはすべて全角文字で入力してください。"
+        lblMessInfo.Text = strEtcMess
         '情報表示.Caption
-        M_strEtcMess = "下記の情報は動作設定の転送が終わった状態で、"
-        M_strEtcMess = M_strEtcMess & "通報装置を運転状態にした後で本ソフトウェアを起動し本体から設定を読み込んだときに表示されます。"
-        lblInfoInfo.Text = M_strEtcMess
+        strEtcMess = "下記の情報は動作設定の転送が終わった状態で、"
+        strEtcMess = strEtcMess & "通報装置を運転状態にした後で本ソフトウェアを起動し本体から設定を読み込んだときに表示されます。"
+        lblInfoInfo.Text = strEtcMess
 
         Call ReadMojiLimit()
 

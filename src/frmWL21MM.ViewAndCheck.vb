@@ -204,7 +204,7 @@ Partial Friend Class frmWL21MM
     Private Function ChkSetting() As Short
         ' Collects every error into one message but moves the tab and focus only to the first one
         ' found. Returns -1 if any error was found, otherwise 0.
-        Dim lngIndx As Short
+        Dim intMojiSuu As Short
         Dim intCount As Short
         Dim blnErr As Boolean
         Dim strTelNum As String
@@ -312,11 +312,11 @@ Partial Friend Class frmWL21MM
                 End If
             Next intMessID
 
-            lngIndx = CountMojiSuu(udtWL21MMNowCfg.strSyozaiti)
-            lblNoSyozaiti.Text = lngIndx
+            intMojiSuu = CountMojiSuu(udtWL21MMNowCfg.strSyozaiti)
+            lblNoSyozaiti.Text = intMojiSuu
             ' These limits match the tooltips: 25 characters for the location and 8 for each
             ' header.
-            If lngIndx > SYOZAITI_INFO_MAX Then
+            If intMojiSuu > SYOZAITI_INFO_MAX Then
                 strMessage = strMessage & lblSyozaiti.Text & "：文字数が設定数を超えています。" & vbNewLine
                 If blnErr = False Then
                     SelectTab4()
@@ -325,9 +325,9 @@ Partial Friend Class frmWL21MM
                 blnErr = True
             End If
 
-            lngIndx = CountMojiSuu(udtWL21MMNowCfg.strKeihouOnHd)
-            lblNoHassei.Text = lngIndx
-            If lngIndx > HASSEI_HD_MAX Then
+            intMojiSuu = CountMojiSuu(udtWL21MMNowCfg.strKeihouOnHd)
+            lblNoHassei.Text = intMojiSuu
+            If intMojiSuu > HASSEI_HD_MAX Then
                 strMessage = strMessage & lblHassei.Text & "：文字数が設定数を超えています。" & vbNewLine
                 If blnErr = False Then
                     SelectTab4()
@@ -336,9 +336,9 @@ Partial Friend Class frmWL21MM
                 blnErr = True
             End If
 
-            lngIndx = CountMojiSuu(udtWL21MMNowCfg.strKeihouOffHd)
-            lblNoKaijo.Text = lngIndx
-            If lngIndx > KAJO_HD_MAX Then
+            intMojiSuu = CountMojiSuu(udtWL21MMNowCfg.strKeihouOffHd)
+            lblNoKaijo.Text = intMojiSuu
+            If intMojiSuu > KAJO_HD_MAX Then
                 strMessage = strMessage & lblKaijo.Text & "：文字数が設定数を超えています。" & vbNewLine
                 If blnErr = False Then
                     SelectTab4()
@@ -350,8 +350,8 @@ Partial Friend Class frmWL21MM
             ' Per-input message lengths are only shown in lblMojiSuu here and are not checked
             ' against a limit.
             For intMessID = 1 To UBound(udtWL21MMNowCfg.strSettenInputMsg)
-                lngIndx = CountMojiSuu(udtWL21MMNowCfg.strSettenInputMsg(intMessID))
-                lblMojiSuu(intMessID).Text = lngIndx
+                intMojiSuu = CountMojiSuu(udtWL21MMNowCfg.strSettenInputMsg(intMessID))
+                lblMojiSuu(intMessID).Text = intMojiSuu
             Next intMessID
         End If
 

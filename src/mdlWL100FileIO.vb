@@ -645,7 +645,7 @@ Module mdlWL100FileIO
         Dim udtWL21MM As WL21MM_CFG
         Dim intLoopCnt As Short
         udtWL21MM = New WL21MM_CFG
-        Dim Dir As String
+        Dim strDir As String
         Dim sMsg As String
 
         Dim oIni As New Cls_Ini
@@ -656,8 +656,8 @@ Module mdlWL100FileIO
         ReadConfigFile = 0
         ' Dir returns "" when nothing matches the path. "." and ".." are refused as well, so only
         ' a real file name goes on.
-        Dir = FileSystem.Dir(strFileName)
-        If Dir <> "" And Dir <> "." And Dir <> ".." Then
+        strDir = FileSystem.Dir(strFileName)
+        If strDir <> "" And strDir <> "." And strDir <> ".." Then
             ' ファイルが存在した場合。
 
             If G_intEditWlType = WL21MMA Or G_intEditWlType = WL21MMD Then
@@ -850,16 +850,16 @@ proc_err:
     ''' </summary>
     Public Function SaveConfigFile(ByRef strFileName As String, ByRef blnOverWrite As Boolean, ByRef lngHwnd As Integer) As Short
         On Error GoTo proc_err
-        Dim Dir As String
+        Dim strDir As String
         Dim udtFileOp As SHFILEOPSTRUCT
         Dim ret As Integer
         Dim oIni As New Cls_Ini
         Dim intLoopCnt As Short
 
         ' 既に設定ファイルが存在するかを確認
-        Dir = FileSystem.Dir(strFileName)
+        strDir = FileSystem.Dir(strFileName)
         ' When the file is absent, the backup step is skipped and the file is written directly.
-        If Dir <> "" Then
+        If strDir <> "" Then
             ' blnOverWrite True skips the prompt, but the backup is still made.
             If blnOverWrite = True Then
                 If (G_intEditWlType = WL21MMA Or G_intEditWlType = WL21MMD) Then
@@ -889,7 +889,7 @@ proc_err:
                     System.Runtime.InteropServices.Marshal.FreeCoTaskMem(udtFileOp.lpszProgressTitle)
                     ' バックアップできなかった（失敗・中止）ときは元のファイルを残して終了する
                     If ret <> 0 Or udtFileOp.fAnyOperationsAborted Then Return -1
-                    ' With the original gone, the Dir test below finds no file and the write goes
+                    ' With the original gone, the strDir test below finds no file and the write goes
                     ' ahead. If the file were still there, nothing would be written.
                     FileSystem.Kill(strFileName)
                 End If
@@ -930,10 +930,10 @@ proc_err:
         End If
 
         ' 設定ファイルの作成
-        Dir = FileSystem.Dir(strFileName, FileAttribute.Normal)
+        strDir = FileSystem.Dir(strFileName, FileAttribute.Normal)
         ' Writing happens only when no file exists at this point. For the two supported models,
         ' the deletion above makes sure of that.
-        If Dir = "" And Dir <> "." And Dir <> ".." Then
+        If strDir = "" And strDir <> "." And strDir <> ".." Then
             If (G_intEditWlType = WL21MMA Or G_intEditWlType = WL21MMD) Then
 
                 oIni.Path = strFileName
@@ -1808,7 +1808,7 @@ proc_err:
     Public Function GetMailCenterIndex(ByRef sCmd As String) As Short
         Dim i As Short
         For i = 1 To G_slstCenterList.Count - 1
-            If G_slstCenterList.GetObject_Renamed(i) = sCmd Then
+            If G_slstCenterList.Item(i) = sCmd Then
                 GetMailCenterIndex = i
                 Exit Function
             End If
@@ -1821,7 +1821,7 @@ proc_err:
     Public Function GetAnswerIndex(ByRef sCmd As String) As Short
         Dim i As Short
         For i = 1 To G_slstAnswerList.Count - 1
-            If G_slstAnswerList.GetObject_Renamed(i) = sCmd Then
+            If G_slstAnswerList.Item(i) = sCmd Then
                 GetAnswerIndex = i
                 Exit Function
             End If
